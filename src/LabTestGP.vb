@@ -1,0 +1,82 @@
+''' <summary>
+''' Entity mapped to dbo.LabTestGP, keyed like its siblings LabTestCSBP and LabTestCSBPSoil.
+''' </summary>
+<Global.System.Data.Linq.Mapping.TableAttribute(Name:="dbo.LabTestGP")>  _
+Partial Public Class LabTestGP
+    Implements Global.System.ComponentModel.INotifyPropertyChanging, Global.System.ComponentModel.INotifyPropertyChanged
+
+    Private Shared emptyChangingEventArgs As Global.System.ComponentModel.PropertyChangingEventArgs = New Global.System.ComponentModel.PropertyChangingEventArgs(String.Empty)
+
+    Private _CentralLabTestID As Integer
+
+    Private _UserID As Integer
+
+    Private _LabTestID As Integer
+
+    Public Sub New()
+        MyBase.New
+    End Sub
+
+    <Global.System.Data.Linq.Mapping.ColumnAttribute(Storage:="_CentralLabTestID", AutoSync:=Global.System.Data.Linq.Mapping.AutoSync.OnInsert, DbType:="Int NOT NULL IDENTITY", IsPrimaryKey:=true, IsDbGenerated:=true)>  _
+    Public Property CentralLabTestID() As Integer
+        Get
+            Return Me._CentralLabTestID
+        End Get
+        Set
+            If ((Me._CentralLabTestID = value)  _
+                        = false) Then
+                Me.SendPropertyChanging
+                Me._CentralLabTestID = value
+                Me.SendPropertyChanged("CentralLabTestID")
+            End If
+        End Set
+    End Property
+
+    <Global.System.Data.Linq.Mapping.ColumnAttribute(Storage:="_UserID", DbType:="Int NOT NULL")>  _
+    Public Property UserID() As Integer
+        Get
+            Return Me._UserID
+        End Get
+        Set
+            If ((Me._UserID = value)  _
+                        = false) Then
+                Me.SendPropertyChanging
+                Me._UserID = value
+                Me.SendPropertyChanged("UserID")
+            End If
+        End Set
+    End Property
+
+    <Global.System.Data.Linq.Mapping.ColumnAttribute(Storage:="_LabTestID", DbType:="Int NOT NULL")>  _
+    Public Property LabTestID() As Integer
+        Get
+            Return Me._LabTestID
+        End Get
+        Set
+            If ((Me._LabTestID = value)  _
+                        = false) Then
+                Me.SendPropertyChanging
+                Me._LabTestID = value
+                Me.SendPropertyChanged("LabTestID")
+            End If
+        End Set
+    End Property
+
+    Public Event PropertyChanging As Global.System.ComponentModel.PropertyChangingEventHandler Implements Global.System.ComponentModel.INotifyPropertyChanging.PropertyChanging
+
+    Public Event PropertyChanged As Global.System.ComponentModel.PropertyChangedEventHandler Implements Global.System.ComponentModel.INotifyPropertyChanged.PropertyChanged
+
+    Protected Overridable Sub SendPropertyChanging()
+        If ((Me.PropertyChangingEvent Is Nothing)  _
+                    = false) Then
+            RaiseEvent PropertyChanging(Me, emptyChangingEventArgs)
+        End If
+    End Sub
+
+    Protected Overridable Sub SendPropertyChanged(ByVal propertyName As [String])
+        If ((Me.PropertyChangedEvent Is Nothing)  _
+                    = false) Then
+            RaiseEvent PropertyChanged(Me, New Global.System.ComponentModel.PropertyChangedEventArgs(propertyName))
+        End If
+    End Sub
+End Class
