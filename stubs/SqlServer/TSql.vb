@@ -5,7 +5,7 @@
 Public Module TSql
 
     ''' <summary>EXEC @RETURN_VALUE = [dbo].[Name] @Arg = @p0, ... [OUTPUT]</summary>
-    Public ReadOnly ExecPattern As New Regex("^\s*EXEC\s+@RETURN_VALUE\s*=\s*(\[dbo\]\.)?\[(?<name>\w+)\](?<args>.*)$", RegexOptions.Singleline Or RegexOptions.IgnoreCase)
+    Public ReadOnly ExecPattern As New Regex("^\s*EXEC\s+(@RETURN_VALUE\s*=\s*)?(\[dbo\]\.)?\[(?<name>\w+)\](?<args>.*)$", RegexOptions.Singleline Or RegexOptions.IgnoreCase)
 
     Private ReadOnly StatementStart As New Regex("^(INSERT|UPDATE|DELETE|SELECT|EXEC|CREATE|ALTER|SET)\b", RegexOptions.IgnoreCase)
 
@@ -93,8 +93,8 @@ Public Module TSql
 
     ''' <summary>
     ''' A CREATE TABLE as SQLite takes it. An identity key becomes the rowid; an identity column
-    ''' that is not the key, and a rowversion, are filled by triggers (a new 8-byte version on
-    ''' every insert and update).
+    ''' that is not the key gets the rowid when the insert gives it no value, and a rowversion a
+    ''' new 8-byte value on every insert and update.
     ''' </summary>
     Private Function CreateTable(ByVal text As String) As IEnumerable(Of String)
         Dim table As String = Regex.Match(text, "^CREATE TABLE \[(\w+)\]", RegexOptions.IgnoreCase).Groups(1).Value
@@ -108,7 +108,7 @@ Public Module TSql
                 text = key.Replace(text, "").Replace(identity.Value, "[" & column & "] INTEGER PRIMARY KEY")
             Else
                 text = text.Replace(identity.Value, "[" & column & "] Int NOT NULL DEFAULT 0")
-                statements.Add(String.Format("CREATE TRIGGER [{0}_identity] AFTER INSERT ON [{0}] BEGIN UPDATE [{0}] SET [{1}] = NEW.rowid WHERE rowid = NEW.rowid; END", table, column))
+                statements.Add(String.Format("CREATE TRIGGER [{0}_identity] AFTER INSERT ON [{0}] WHEN NEW.[{1}] = 0 BEGIN UPDATE [{0}] SET [{1}] = NEW.rowid WHERE rowid = NEW.rowid; END", table, column))
             End If
         End If
         Dim version As Match = Regex.Match(text, "\[(\w+)\] rowversion NOT NULL", RegexOptions.IgnoreCase)
