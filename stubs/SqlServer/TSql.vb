@@ -51,7 +51,7 @@ Public Module TSql
 
     ''' <summary>The expressions that SQLite spells otherwise.</summary>
     Public Function Rewrite(ByVal text As String) As String
-        text = Regex.Replace(text, "\[dbo\]\.", "", RegexOptions.IgnoreCase)
+        text = Procedures.Inline(Regex.Replace(text, "\[dbo\]\.", "", RegexOptions.IgnoreCase))
         text = Regex.Replace(text, "SCOPE_IDENTITY\(\)", "last_insert_rowid()", RegexOptions.IgnoreCase)
         text = Regex.Replace(text, "@@ROWCOUNT", "changes()", RegexOptions.IgnoreCase)
         Dim at As Integer = text.IndexOf("CONVERT(", StringComparison.OrdinalIgnoreCase)
@@ -67,15 +67,15 @@ Public Module TSql
         Return text
     End Function
 
-    ''' <summary>The index of the first character c at this depth of parentheses.</summary>
-    Private Function Closing(ByVal text As String, ByVal start As Integer, ByVal c As Char) As Integer
+    ''' <summary>The index of the first character c at this depth of parentheses (else the end).</summary>
+    Friend Function Closing(ByVal text As String, ByVal start As Integer, ByVal c As Char) As Integer
         Dim depth As Integer = 0
         For i As Integer = start To text.Length - 1
             If depth = 0 AndAlso text(i) = c Then Return i
             If text(i) = "("c Then depth += 1
             If text(i) = ")"c Then depth -= 1
         Next
-        Throw New ArgumentException("Unbalanced CONVERT in: " & text)
+        Return text.Length
     End Function
 
     Private Function Affinity(ByVal type As String) As String
