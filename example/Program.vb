@@ -15,9 +15,10 @@ Module Program
             If isNew Then context.CreateDatabase()
             If args.Length > 1 Then
                 Const userID As Integer = 1
-                Dim farmID As Integer = If(context.Farms.Max(Function(f) CType(f.FarmID, Integer?)), 0) + 1
-                Dim paddockID As Integer = If(context.Paddocks.Max(Function(p) CType(p.PaddockID, Integer?)), 0)
-                Dim contactID As Integer = If(context.Contacts.Max(Function(c) CType(c.ContactID, Integer?)), 0) + 1
+                ' The database hands out each table's next ID for the user.
+                Dim farmID As Integer = context.getUniqueIDByTable("Farm", "FarmID", userID).Single().Column1.Value
+                Dim paddockID As Integer = context.getUniqueIDByTable("Paddock", "PaddockID", userID).Single().Column1.Value - 1
+                Dim contactID As Integer = context.getUniqueIDByTable("Contact", "ContactID", userID).Single().Column1.Value
                 Dim farm As New Farm With {.UserID = userID, .FarmID = farmID, .FarmName = args(1), .DateCreated = Date.Now, .DateModified = Date.Now,
                     .Contact = New Contact With {.UserID = userID, .ContactID = contactID, .Surname = args(1), .DateCreated = Date.Now, .DateModified = Date.Now}}
                 For Each name As String In args.Skip(2)
