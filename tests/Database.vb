@@ -16,6 +16,6 @@ Public Class Database
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        If Environment.GetEnvironmentVariable("KEEPDB") Is Nothing Then IO.File.Delete(File)
+        IO.File.Delete(File)
     End Sub
 End Class
