@@ -3,7 +3,7 @@ Public Class ConnectionHelperTests
     <Fact>
     Public Sub WithoutAnAggregationEntryTheDefaultContextsStringIsReturned()
         Dim expected As String = New AggregationDataContext().Connection.ConnectionString
-        Assert.Contains("Initial Catalog=Aggregation", expected)
+        Assert.EndsWith("MSSQLSERVER2012;Initial Catalog=Aggregation;Persist Security Info=True;User ID=dbuser", expected)
         Assert.Equal(expected, ConnectionHelper.AggregationConnection)
     End Sub
 

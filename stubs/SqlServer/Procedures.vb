@@ -67,6 +67,7 @@ Public Module Procedures
         Next
         Dim reader As SqliteDataReader = Nothing
         For Each statement As String In body.Statements
+            If reader IsNot Nothing Then reader.Dispose()
             Dim command As SqliteCommand = sqlite.CreateCommand()
             command.CommandText = Regex.Replace(Inline(statement), "\{(@\w+)(\.(@\w+))?\}", Function(m) Identifier(sqlite, CStr(variables(m.Groups(1).Value)), If(m.Groups(3).Success, CStr(variables(m.Groups(3).Value)), Nothing)))
             For Each variable In variables
