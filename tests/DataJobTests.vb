@@ -307,7 +307,7 @@ Public Class DataJobTests
                 context.SubmitChanges()
             End Using
             Using context As AggregationDataContext = db.Open(), stale As AggregationDataContext = db.Open()
-                Dim staleFarm As Farm = stale.Farms.Single(Function(f) f.FarmID = 1)
+                Dim staleFarm As Farm = stale.Farms.First(Function(f) f.FarmID = 1)
                 context.Farms.Single(Function(f) f.FarmID = 1).FarmName = "Hillside East"
                 context.SubmitChanges()
                 staleFarm.FarmName = "Hillside West"

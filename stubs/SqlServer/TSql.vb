@@ -50,7 +50,7 @@ Public Module TSql
     End Function
 
     ''' <summary>The expressions that SQLite spells otherwise.</summary>
-    Public Function Rewrite(ByVal text As String) As String
+    Private Function Rewrite(ByVal text As String) As String
         text = Procedures.Inline(Regex.Replace(text, "\[dbo\]\.", "", RegexOptions.IgnoreCase))
         text = Regex.Replace(text, "SCOPE_IDENTITY\(\)", "last_insert_rowid()", RegexOptions.IgnoreCase)
         text = Regex.Replace(text, "@@ROWCOUNT", "changes()", RegexOptions.IgnoreCase)
