@@ -80,7 +80,7 @@ Public Module Procedures
                 Next
             End If
         Next
-        parameters("@RETURN_VALUE").Value = Convert.ToInt32(variables("@RETURN_VALUE"))
+        If parameters.Contains("@RETURN_VALUE") Then parameters("@RETURN_VALUE").Value = Convert.ToInt32(variables("@RETURN_VALUE"))
         For Each argument As Match In arguments
             If argument.Groups("output").Success Then parameters(argument.Groups("value").Value).Value = variables(argument.Groups("name").Value)
         Next
