@@ -273,7 +273,7 @@ Public Class BPAM_ChemMix
 			If (Me._Date.Equals(value) = false) Then
 				Me.SendPropertyChanging
 				Me._Date = value
-				Me.SendPropertyChanged("[Date]")
+				Me.SendPropertyChanged("Date")
 			End If
 		End Set
 	End Property
@@ -454,7 +454,7 @@ Public Class BPAM_ChemMix
 			If (String.Equals(Me._Operator, value) = false) Then
 				Me.SendPropertyChanging
 				Me._Operator = value
-				Me.SendPropertyChanged("[Operator]")
+				Me.SendPropertyChanged("Operator")
 			End If
 		End Set
 	End Property

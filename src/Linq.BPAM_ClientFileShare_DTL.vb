@@ -95,7 +95,7 @@ Public Class BPAM_ClientFileShare_DTL
 						= false) Then 
 				Me.SendPropertyChanging
 				Me._ReadOnly = value
-				Me.SendPropertyChanged("[ReadOnly]")
+				Me.SendPropertyChanged("ReadOnly")
 			End If
 		End Set
 	End Property
