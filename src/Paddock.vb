@@ -147,8 +147,7 @@ Public Class Paddock
         Set
             ' Shared String.Equals accepts Nothing on either side and compares ordinally, so a
             ' change of letter case alone counts as a change.
-            If ((String.Equals(Me._PaddockName, value) = false) _
-                        = true) Then
+            If (String.Equals(Me._PaddockName, value) = false) Then
                 Me.SendPropertyChanging
                 Me._PaddockName = value
                 Me.SendPropertyChanged("PaddockName")
@@ -162,8 +161,7 @@ Public Class Paddock
             Return Me._GeneralNotes
         End Get
         Set
-            If ((String.Equals(Me._GeneralNotes, value) = false) _
-                        = true) Then
+            If (String.Equals(Me._GeneralNotes, value) = false) Then
                 Me.SendPropertyChanging
                 Me._GeneralNotes = value
                 Me.SendPropertyChanged("GeneralNotes")
@@ -177,8 +175,7 @@ Public Class Paddock
             Return Me._FertilizerNotes
         End Get
         Set
-            If ((String.Equals(Me._FertilizerNotes, value) = false) _
-                        = true) Then
+            If (String.Equals(Me._FertilizerNotes, value) = false) Then
                 Me.SendPropertyChanging
                 Me._FertilizerNotes = value
                 Me.SendPropertyChanged("FertilizerNotes")

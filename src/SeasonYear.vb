@@ -151,8 +151,7 @@ Imports System.ComponentModel
         Set(ByVal value As Binary)
             ' The shared Object.Equals tolerates Nothing, which this field holds on a new entity
             ' until its first insert.
-            If ((Object.Equals(Me._UpdateVer, value) = false) _
-                        = True) Then
+            If (Object.Equals(Me._UpdateVer, value) = false) Then
                 Me.SendPropertyChanging()
                 Me._UpdateVer = value
                 Me.SendPropertyChanged("UpdateVer")

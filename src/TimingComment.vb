@@ -242,8 +242,7 @@ Imports System.ComponentModel
         Set(ByVal value As Binary)
             ' The shared Object.Equals handles a Nothing rowversion on a new, unsaved entity.
             ' AutoSync.Always refreshes this value after every insert and update.
-            If ((Object.Equals(Me._UpdateVer, value) = false) _
-                        = True) Then
+            If (Object.Equals(Me._UpdateVer, value) = false) Then
                 Me.SendPropertyChanging()
                 Me._UpdateVer = value
                 Me.SendPropertyChanged("UpdateVer")
